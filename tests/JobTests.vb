@@ -11,10 +11,10 @@ Public Class JobTests
     ' Written as frmScr and frmCnfg write it: under Mono another spelling of the same key is cached apart.
     Private Const SubKey As String = "Software\\CattySaver"
     Private ReadOnly savedSpeed As Object = Speed()
-    Private pending As EventHandler
+    Private ReadOnly pending As New Timer With {.Interval = 100}
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        RemoveHandler Application.Idle, pending
+        pending.Dispose()
         SetSpeed(savedSpeed)
     End Sub
 
@@ -23,7 +23,9 @@ Public Class JobTests
         If value Is Nothing Then
             Registry.CurrentUser.DeleteSubKey(SubKey, False)
         Else
-            Registry.CurrentUser.CreateSubKey(SubKey).SetValue("Speed", value)
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(SubKey)
+                key.SetValue("Speed", value)
+            End Using
         End If
     End Sub
 
@@ -32,18 +34,18 @@ Public Class JobTests
         Return If(key Is Nothing, Nothing, key.GetValue("Speed"))
     End Function
 
-    ' Runs act on the first open form of type T once a message loop is idle, as a user would act on it.
+    ' Acts on the first shown form of type T from within its message loop, as a user would act on it.
     Private Sub OnOpen(Of T As Form)(ByVal act As Action(Of T))
-        pending = Sub(sender, e)
-                      For Each f As Form In Application.OpenForms
-                          If TypeOf f Is T Then
-                              RemoveHandler Application.Idle, pending
-                              act(DirectCast(f, T))
-                              Exit For
-                          End If
-                      Next
-                  End Sub
-        AddHandler Application.Idle, pending
+        AddHandler pending.Tick, Sub(sender, e)
+                                     For Each f As Form In Application.OpenForms
+                                         If TypeOf f Is T AndAlso f.Visible Then
+                                             pending.Stop()
+                                             act(DirectCast(f, T))
+                                             Exit For
+                                         End If
+                                     Next
+                                 End Sub
+        pending.Start()
     End Sub
 
     Private Shared Sub Raise(ByVal f As Form, ByVal method As String, ByVal e As EventArgs)
