@@ -19,6 +19,7 @@ Public Class frmScr
         i = rnd.Next(MaxPicCNT)
 
         With Picture1
+            If .Image IsNot Nothing Then .Image.Dispose()
             .Image = Nothing
             .SizeMode = PictureBoxSizeMode.AutoSize
         End With
