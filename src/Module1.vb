@@ -9,22 +9,18 @@ Module Module1
     ''' settings open.
     ''' </summary>
     Public Sub Main(ByVal args As String())
-        Dim ret As Boolean = False
         If args.Length > 0 Then
             ' Only the first two characters count, lower-cased, so "/S" and "/C:1234" both match.
             sStartType = args(0).ToLower.Trim.Substring(0, 2)
             Select Case sStartType
                 Case "/c"
-                    Dim l As New frmCnfg
-                    l.ShowDialog()
+                    Dim cnfg As New frmCnfg
+                    cnfg.ShowDialog()
                     Exit Sub
                 Case "/s"
-                    ret = PrevInstance()
-                    If ret = True Then
-
-                    Else
-                        Dim m As New frmScr
-                        m.ShowDialog()
+                    If Not PrevInstance() Then
+                        Dim scr As New frmScr
+                        scr.ShowDialog()
                     End If
                 Case "/a"
                     MsgBox("パスワードには対応していません")
@@ -33,8 +29,8 @@ Module Module1
                     Exit Sub
             End Select
         Else
-                Dim defget As New frmCnfg
-                defget.ShowDialog()
+                Dim cnfg As New frmCnfg
+                cnfg.ShowDialog()
                 Exit Sub
         End If
 
@@ -55,7 +51,7 @@ Module Module1
 
     Function GetScaleWidth(ByVal frm As Form) As Int32
 
-        Dim nScaleWidth, nCorrect As Int32, ctl As Control
+        Dim nScaleWidth As Int32, ctl As Control
 
         nScaleWidth = frm.ClientSize.Width
         For Each ctl In frm.Controls
@@ -68,8 +64,7 @@ Module Module1
             End With
         Next
         ' Client width 800 with a 100-wide control docked left gives 800 - 100 - 4 = 696.
-        nCorrect = nScaleWidth - frmedge
-        Return nCorrect
+        Return nScaleWidth - frmedge
 
     End Function
 
