@@ -99,7 +99,7 @@ Public Class frmScr
         Try
             obj = Registry.CurrentUser
             obj = obj.OpenSubKey("Software\\CattySaver")
-            objSpeed = (obj.GetValue("Speed"))
+            objSpeed = obj.GetValue("Speed")
 
             obj.Close()
 
